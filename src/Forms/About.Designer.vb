@@ -183,6 +183,7 @@ Partial Class About
         Me.ClientSize = New System.Drawing.Size(462, 225)
         Me.Controls.Add(Me.graBkg)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "About"

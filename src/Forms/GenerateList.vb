@@ -20,12 +20,13 @@ Public Class GenerateList
         Dim strCardNumber As String
         Dim NumberList As New List(Of String)
         CreditCard = New CardDetails
-        ' The combo position itself is passed as the issuer identifier.
-        CreditCard.IssuerIdentifier = Common.Forms.Main.cboGenerate_Issuer.SelectedIndex
         ' intLoop starts at 0 and rises only when a new number is kept, so the loop ends after
         ' exactly 100 distinct numbers. If the generator can yield fewer than 100 distinct values,
         ' the loop never ends.
         Do While intLoop <= 99
+            ' The combo position itself is passed as the issuer identifier. It is set before each
+            ' Generate, because Generate derives the issuer again from the digits it made.
+            CreditCard.IssuerIdentifier = Common.Forms.Main.cboGenerate_Issuer.SelectedIndex
             CreditCard.Generate()
             strCardNumber = CreditCard.CreditCardNumber
             ' Repeats are dropped without counting, so the generator simply runs again.
