@@ -266,13 +266,14 @@ Class CardDetails
     End Property
 
     ''' <summary>
-    ''' Builds the result by appending each character for which Char.IsNumber is true, keeping their
-    ''' order; an empty input returns an empty string.
+    ''' Builds the result by appending each character from 0 to 9, keeping their order; other
+    ''' numerals, such as full-width digits, are dropped like symbols. An empty input returns an
+    ''' empty string.
     ''' </summary>
     Private Function GetDigitsOnly(ByVal Text As String) As String
         Dim sDigits As String = ""
         For Each c As Char In Text
-            If Char.IsNumber(c) Then
+            If c >= "0"c And c <= "9"c Then
                 sDigits += c
             End If
         Next
@@ -374,9 +375,10 @@ Class CardDetails
 
     ''' <summary>
     ''' Generates a credit card number from the prefix and length of the current issuer.
-    ''' Then it sets the Credit Card Number from this generated value.
+    ''' Then it sets the Credit Card Number from this generated value. Unknown has no prefix or
+    ''' length, so for it nothing is generated and the number is left as it was.
     ''' </summary>
-    ''' <returns>Number of iterations it took to generate the card.</returns>
+    ''' <returns>Number of iterations it took to generate the card; 0 for Unknown.</returns>
     Friend Function Generate() As Integer
         ' Starts each attempt from the issuer prefix, pads it with random digits to the issuer's
         ' length, and if the checksum fails tries every replacement for the last digit. For
@@ -393,6 +395,7 @@ Class CardDetails
         ' Generate a valid card number from a random
         ' account prefix.
         nLength = IssuerEnumToLength()
+        If nLength = 0 Then Return 0
 
         ' Use a Random object to generate random card numbers.
         Dim Randomizer As New Random

@@ -42,6 +42,16 @@ Public Class JobTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Lets the control handle a key's release as it would one from the keyboard; SendKeys reaches
+    ''' no window under Xvfb, so the message is handed to the control directly.
+    ''' </summary>
+    Private Shared Sub KeyUpOn(ByVal control As Control, ByVal key As Keys)
+        Const WM_KEYUP As Integer = &H101
+        Dim process As Reflection.MethodInfo = GetType(Control).GetMethod("ProcessKeyMessage", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        process.Invoke(control, {Message.Create(control.Handle, WM_KEYUP, New IntPtr(key), IntPtr.Zero)})
+    End Sub
+
     <Fact>
     Public Sub TestShowsIndustryIssuerAndValidity()
         Main.txtTest_Number.Text = "4111 1111 1111 1111"
@@ -97,11 +107,17 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub AboutShowsTheVersionAndClearsItsFormOnClose()
+    Public Sub AboutShowsTheVersionAndClosesOnEscapeFromALink()
         Dim version As String = Nothing
+        Dim closedByEscape As Boolean
         ClickAndClose(AddressOf Main.tssAbout.PerformClick, Function() CreditCarder.Common.Forms.About,
-                      Sub(shown) version = CType(shown, About).labVersion.Text)
+                      Sub(shown)
+                          version = CType(shown, About).labVersion.Text
+                          KeyUpOn(CType(shown, About).lnkWebsite, Keys.Escape)
+                          closedByEscape = CreditCarder.Common.Forms.About Is Nothing
+                      End Sub)
         Assert.Equal("Credit Carder v" & Application.ProductVersion.Substring(0, 4), version)
+        Assert.True(closedByEscape)
         Assert.Null(CreditCarder.Common.Forms.About)
     End Sub
 End Class
