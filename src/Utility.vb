@@ -7,11 +7,10 @@ Imports CreditCarder.Enumerations
 ''' </summary>
 Public Class Utility
     ''' <summary>
-    ''' Returns the text typed as Object, although the value is always a String. Digits 4 and 5
-    ''' share the wording "Banking and financial", so the two values cannot be told apart from the
-    ''' text alone.
+    ''' Digits 4 and 5 share the wording "Banking and financial", so the two values cannot be told
+    ''' apart from the text alone.
     ''' </summary>
-    Friend Shared Function ResolveMII(ByVal mii As Enumerations.MajorIndustryIdentifier) As Object
+    Friend Shared Function ResolveMII(ByVal mii As Enumerations.MajorIndustryIdentifier) As String
         Dim _return As String = "Unknown"
         Select Case mii
             Case Enumerations.MajorIndustryIdentifier.ISOTC68 : _return = "ISO/TC 68 and other industry assignments"

@@ -51,7 +51,6 @@ Public Class Main
 
    Private Sub cmdTest_Check_Click(sender As System.Object, e As System.EventArgs) Handles cmdTest_Check.Click
       Dim ValidationMessage As String = "Unknown error!?"
-      Dim IsValid As Boolean = True
 
       ' Length counts every character, spaces included, so any input of 10 characters or fewer is
       ' rejected here. This early exit leaves the industry, issuer and valid labels showing the
@@ -66,18 +65,16 @@ Public Class Main
       Dim CardDetails As New CardDetails(txtTest_Number.Text)
 
       ' Populate the related fields
-      labTest_Industry.Text = CStr(ResolveMII(CardDetails.MajorIndustryIdentifier))
+      labTest_Industry.Text = ResolveMII(CardDetails.MajorIndustryIdentifier)
       labTest_Issuer.Text = ResolveII(CardDetails.IssuerIdentifier)
 
       ' Does the check digit sum verify? (Luhn Algorithm)
       Select Case CardDetails.IsValid()
-         ' Select Case on a Boolean: False takes this branch.
          Case False           ' No, the combination of the credit card's numbers do not total mod 10
             labTest_Valid.Text = "No"
             picIsValid.Image = My.Resources.delete
             ValidationMessage = "The entered credit card number does not appear to be valid."
-         ' IsValid is the local set to True above, so this branch acts as Case True.
-         Case IsValid         ' Yes, the combination of credit card's numbers total mod 10
+         Case True            ' Yes, the combination of credit card's numbers total mod 10
             labTest_Valid.Text = "Yes"
             picIsValid.Image = My.Resources.check
             ValidationMessage = "The entered credit card number appears to be valid."

@@ -253,7 +253,6 @@ Class CardDetails
             Return _CreditCardNumber
         End Get
         Set(ByVal value As String)
-            _CreditCardNumber = value
             ' Only the digits are kept, so "4111-1111 1111-1111" is stored as the 16 characters
             ' 4111111111111111.
             _CreditCardNumber = GetDigitsOnly(value)
