@@ -1,7 +1,7 @@
 Namespace My.Resources
 
     ''' <summary>
-    ''' The images of My Project/Resources.resx.
+    ''' The images of My/Resources.resx.
     ''' </summary>
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
     Friend Module Resources
